@@ -10,9 +10,9 @@ Public Class MainFormTests
             form.Show()
             Dim list As ListView = CType(form.Controls("ListView"), ListView)
             For i As Integer = 0 To files.Length - 1 Step 2
-                Dim file As String = Path.Combine(Folder, files(i))
-                System.IO.File.WriteAllText(file, files(i + 1))
-                list.Items.Add(file, 0)
+                Dim input As String = Path.Combine(Folder, files(i))
+                File.WriteAllText(input, files(i + 1))
+                list.Items.Add(input, 0)
             Next
             CType(form.Controls("ButtonConvertFiles"), Button).PerformClick()
             Return list.Items.Cast(Of ListViewItem).Select(Function(item) item.ImageIndex).ToArray()
@@ -25,7 +25,7 @@ Public Class MainFormTests
     End Function
 
     Private Function Csv(name As String) As String()
-        Return System.IO.File.ReadAllLines(Path.Combine(Folder, name))
+        Return File.ReadAllLines(Path.Combine(Folder, name))
     End Function
 
     <Fact>
@@ -41,8 +41,8 @@ Public Class MainFormTests
         Assert.Equal({2, 2, 1}, Convert("short.asc", Record("AB 12", "0001"),
                                         "text.asc", Record("AB 12", "00A12"),
                                         "good.asc", Record("AB 12", "00012")))
-        Assert.False(System.IO.File.Exists(Path.Combine(Folder, "short.csv")))
-        Assert.False(System.IO.File.Exists(Path.Combine(Folder, "text.csv")))
+        Assert.False(File.Exists(Path.Combine(Folder, "short.csv")))
+        Assert.False(File.Exists(Path.Combine(Folder, "text.csv")))
         Assert.Equal({"Artikel-Nr.;Menge", "AB12;12"}, Csv("good.csv"))
     End Sub
 
@@ -57,6 +57,7 @@ Public Class MainFormTests
         End Using
         Assert.Equal({"Name|Wert", " +plus|x"}, Csv("t.csv"))
     End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(Folder, True)
     End Sub
