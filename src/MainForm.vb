@@ -115,10 +115,15 @@ Public Class MainForm
                 ' For example, C:\x\a.asc becomes C:\x\a.csv.
                 Dim fullpath As String = dir & "\" & fileNameWithoutExtension & ".csv"
 
-                ' Silent mode skips the dialog, and the file is overwritten without asking.
-                DataTable2CSV(DT, fullpath, ";", True)
+                Try
+                    ' Silent mode skips the dialog, and the file is overwritten without asking.
+                    DataTable2CSV(DT, fullpath, ";", True)
 
-                item.ImageIndex = 1
+                    item.ImageIndex = 1
+                Catch ex As Exception
+                    ' A target that is locked or can't be written marks only this file as failed.
+                    item.ImageIndex = 2
+                End Try
 
             Else
 

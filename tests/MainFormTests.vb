@@ -44,6 +44,11 @@ Public Class MainFormTests
         Assert.False(File.Exists(Path.Combine(Folder, "short.csv")))
         Assert.False(File.Exists(Path.Combine(Folder, "text.csv")))
         Assert.Equal({"Artikel-Nr.;Menge", "AB12;12"}, Csv("good.csv"))
+
+        Using locked As FileStream = File.Open(Path.Combine(Folder, "good.csv"), FileMode.Open, FileAccess.Read, FileShare.None)
+            Assert.Equal({2, 1}, Convert("good.asc", Record("AB 12", "00012"), "next.asc", Record("CD", "00003")))
+        End Using
+        Assert.Equal({"Artikel-Nr.;Menge", "CD;3"}, Csv("next.csv"))
     End Sub
 
     <Fact>
