@@ -28,7 +28,7 @@ Public Class MainForm
 
     Private ImageList As New ImageList
 
-    Private Function GetFileDataTable(ByVal [file] As String) As DataTable
+    Private Function GetFileDataTable(ByVal file As String) As DataTable
 
         Dim DataColumn1 As String = "Artikel-Nr."
         Dim DataColumn2 As String = "Menge"
@@ -139,9 +139,9 @@ Public Class MainForm
 
         Dim writer As System.IO.StreamWriter = Nothing
         Dim ok As Boolean = False
-        Dim fopp As New SaveFileDialog
+        Dim saveDialog As New SaveFileDialog
 
-        With fopp
+        With saveDialog
             .FileName = filename
             .Filter = "CSV Datei (*.csv)|*.csv"
         End With
@@ -149,7 +149,7 @@ Public Class MainForm
         If silent Then
             ok = True
         Else
-            If (fopp.ShowDialog = Windows.Forms.DialogResult.OK) Then
+            If (saveDialog.ShowDialog = Windows.Forms.DialogResult.OK) Then
                 ok = True
             End If
         End If
@@ -159,7 +159,7 @@ Public Class MainForm
             Try
                 ' In silent mode the dialog is never shown, so FileName is the path passed in.
                 ' Encoding.Default is the system ANSI code page.
-                writer = New System.IO.StreamWriter(fopp.FileName, False, System.Text.Encoding.Default)
+                writer = New System.IO.StreamWriter(saveDialog.FileName, False, System.Text.Encoding.Default)
                 Dim sep As String = ""
                 Dim builder As New System.Text.StringBuilder
 
@@ -193,7 +193,7 @@ Public Class MainForm
 
                 Next
 
-                If silent = False Then MessageBox.Show("Daten erfolgreich nach " & fopp.FileName & " exportiert!")
+                If silent = False Then MessageBox.Show("Daten erfolgreich nach " & saveDialog.FileName & " exportiert!")
 
             Finally
                 If Not (writer Is Nothing) Then writer.Close()
