@@ -30,14 +30,14 @@ Public Class MainForm
 
     Private Function GetFileDataTable(ByVal file As String) As DataTable
 
-        Dim DataColumn1 As String = "Artikel-Nr."
-        Dim DataColumn2 As String = "Menge"
+        Dim ColumnArtNr As String = "Artikel-Nr."
+        Dim ColumnMenge As String = "Menge"
 
         Dim DT As New DataTable()
 
         'Spalten definieren
-        Dim COLUMNS() As DataColumn = {New DataColumn(DataColumn1),
-                                       New DataColumn(DataColumn2)}
+        Dim COLUMNS() As DataColumn = {New DataColumn(ColumnArtNr),
+                                       New DataColumn(ColumnMenge)}
 
         'Spalten hinzufügen
         DT.Columns.AddRange(COLUMNS)
@@ -63,9 +63,9 @@ Public Class MainForm
 
                 Dim ROW As DataRow = DT.NewRow()
                 ' This removes every space, including spaces inside the article number.
-                ROW(DataColumn1) = RowArtNr.Replace(" ", "")
+                ROW(ColumnArtNr) = RowArtNr.Replace(" ", "")
                 ' A non-numeric quantity field throws and fails the whole file.
-                ROW(DataColumn2) = System.Convert.ToInt32(RowMenge)
+                ROW(ColumnMenge) = System.Convert.ToInt32(RowMenge)
 
                 DT.Rows.Add(ROW)
 
